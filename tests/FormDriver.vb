@@ -1,5 +1,3 @@
-Imports System.Reflection
-
 ' Forms on several test threads at once crash Mono's drawing library.
 <Assembly: CollectionBehavior(DisableTestParallelization:=True)>
 
@@ -21,7 +19,7 @@ Friend Class FormDriver
     ' Under Mono a message box is a form whose text is in its private field msgbox_text.
     Private Sub Closer_Tick(ByVal sender As Object, ByVal e As EventArgs) Handles Closer.Tick
         For Each box As Form In Application.OpenForms.Cast(Of Form).Where(Function(f) f IsNot Form).ToList()
-            Messages.Add(box.GetType().GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(box))
+            Messages.Add(box.GetType().GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(box))
             box.Close()
         Next
     End Sub

@@ -1,8 +1,6 @@
-Imports Microsoft.VisualBasic.Devices
-
 Public Class FormTests
     Private Shared Function MachinePorts() As String()
-        Return New Ports().SerialPortNames.ToArray()
+        Return New Microsoft.VisualBasic.Devices.Ports().SerialPortNames.ToArray()
     End Function
 
     <Fact>
