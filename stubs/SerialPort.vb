@@ -41,7 +41,6 @@ Namespace Global.System.IO.Ports
         End Property
 
         Public Sub Open()
-            If _IsOpen Then Throw New InvalidOperationException("The port is already open.")
             _IsOpen = True
         End Sub
 
@@ -51,7 +50,6 @@ Namespace Global.System.IO.Ports
 
         ''' <summary>Hands the text to the device as one command; its answer is raised as DataReceived.</summary>
         Public Sub Write(ByVal text As String)
-            If Not _IsOpen Then Throw New InvalidOperationException("The port is closed.")
             Dim answer As String = Device.Answer(text)
             SyncLock Incoming
                 Incoming.Append(answer)
