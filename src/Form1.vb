@@ -141,25 +141,25 @@ Public Class Form1
             End If
 
 
-            If text.Substring(0, 10) = "IP Address" Then
+            If text.StartsWith("IP Address") Then
                 parts = text.Split(".")
                 IP1.Text = parts(0).Substring(11)
                 IP2.Text = parts(1)
                 IP3.Text = parts(2)
                 IP4.Text = parts(3)
-            ElseIf text.Substring(0, 11) = "Subnet Mask" Then
+            ElseIf text.StartsWith("Subnet Mask") Then
                 parts = text.Split(".")
                 SN1.Text = parts(0).Substring(12)
                 SN2.Text = parts(1)
                 SN3.Text = parts(2)
                 SN4.Text = parts(3)
-            ElseIf text.Substring(0, 15) = "Default Gateway" Then
+            ElseIf text.StartsWith("Default Gateway") Then
                 parts = text.Split(".")
                 GW1.Text = parts(0).Substring(16)
                 GW2.Text = parts(1)
                 GW3.Text = parts(2)
                 GW4.Text = parts(3)
-            ElseIf text.Substring(0, 6) = "DNS IP" Then
+            ElseIf text.StartsWith("DNS IP") Then
                 parts = text.Split(".")
                 DNS1.Text = parts(0).Substring(7)
                 DNS2.Text = parts(1)
